@@ -78,16 +78,19 @@ Public Class CommandsAndSettings
 
     Private Sub XYCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles XYCheckBox.CheckedChanged
         'Включение или выключение настройки допуска для плановых отклонений
+        XYToleranceNumericUpDown.Enabled = XYCheckBox.Checked
         My.Settings.Save()
     End Sub
 
     Private Sub ZUCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles ZUCheckBox.CheckedChanged
         'Включение или выключение настройки допуска для отклонения вверх
+        ZUToleranceNumericUpDown.Enabled = ZUCheckBox.Checked
         My.Settings.Save()
     End Sub
 
     Private Sub ZDCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles ZDCheckBox.CheckedChanged
         'Включение или выключение настройки допуска для отклонения вниз
+        ZDToleranceNumericUpDown.Enabled = ZDCheckBox.Checked
         My.Settings.Save()
     End Sub
 End Class
