@@ -245,10 +245,10 @@ Namespace Autodesk.AutoCAD.DatabaseServices
     Public Class BlockTableRecord
         Inherits DBObject
 
-        Private ReadOnly _entities As New List(Of Entity)
-
+        ''' <summary>
+        ''' The entity is drawn when the transaction that added it commits.
+        ''' </summary>
         Public Function AppendEntity(entity As Entity) As ObjectId
-            _entities.Add(entity)
             Return New ObjectId(entity)
         End Function
     End Class
